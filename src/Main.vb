@@ -494,30 +494,7 @@ Public Class main
         doc_for_print.DefaultPageSettings.Landscape = True
 
         ' The totals are zeroed before the preview, so each print starts from zero.
-        count_names = 0
-        summ_slov = 0
-        summ_ozenok = 0
-        osut = 0
-        nije_norm = 0
-        norm = 0
-        vishe_norm = 0
-        bykvi = 0
-        slogi = 0
-        slovaislogi = 0
-        slova = 0
-        bezosh = 0
-        odinosh = 0
-        triosh = 0
-        zamena = 0
-        propusk = 0
-        ydarenie = 0
-        okonchanie = 0
-        poterya = 0
-
-        kolPyat = 0
-        kolChet = 0
-        koltro = 0
-        koldvo = 0
+        zero_totals()
         Try
             printForm.ShowDialog()
         Catch ex As Exception

@@ -45,6 +45,36 @@ Module printModule
     Public koltro As Integer = 0
     Public koldvo As Integer = 0
 
+    ''' <summary>
+    ''' PrintPage only adds to the totals, so they are zeroed before each preview or print.
+    ''' </summary>
+    Public Sub zero_totals()
+        count_names = 0
+        summ_slov = 0
+        summ_ozenok = 0
+        osut = 0
+        nije_norm = 0
+        norm = 0
+        vishe_norm = 0
+        bykvi = 0
+        slogi = 0
+        slovaislogi = 0
+        slova = 0
+        bezosh = 0
+        odinosh = 0
+        triosh = 0
+        zamena = 0
+        propusk = 0
+        ydarenie = 0
+        okonchanie = 0
+        poterya = 0
+
+        kolPyat = 0
+        kolChet = 0
+        koltro = 0
+        koldvo = 0
+    End Sub
+
     Private Sub doc_for_print_PRINT(ByVal sender As System.Object, ByVal ev As System.Drawing.Printing.PrintPageEventArgs) Handles doc_for_print.PrintPage
 
         Dim index_theme As Integer

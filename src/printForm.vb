@@ -1,0 +1,15 @@
+Public Class printForm
+
+    Private Sub numberlist_ValueChanged(sender As Object, e As EventArgs) Handles numberlist.ValueChanged
+        PrintPreviewControl1.StartPage = numberlist.Value - 1
+    End Sub
+
+    Private Sub print_button_Click(sender As Object, e As EventArgs) Handles print_button.Click
+        ' printModule adds to its totals on every page it draws, so they are zeroed again, as for
+        ' the preview. The page count found by the preview is kept.
+        Dim pages As Decimal = numberlist.Maximum
+        zero_totals()
+        doc_for_print.Print()
+        numberlist.Maximum = pages
+    End Sub
+End Class

@@ -1,0 +1,18 @@
+' Stand-in for ADOX (ADO Extensions for DDL), a COM library that this machine does not have.
+' Catalog.Create makes the empty SQLite file that the System.Data.OleDb stand-in opens.
+Imports Mono.Data.Sqlite
+
+Namespace Global.ADOX
+
+    Public Class Catalog
+
+        ''' <summary>
+        ''' Like Jet, it throws when the file already exists or cannot be made.
+        ''' </summary>
+        Public Sub Create(connection_string As String)
+            Dim path As String = Global.System.Data.OleDb.OleDbConnection.data_source(connection_string)
+            If IO.File.Exists(path) Then Throw New IO.IOException("The database already exists: " & path)
+            SqliteConnection.CreateFile(path)
+        End Sub
+    End Class
+End Namespace
