@@ -135,6 +135,9 @@ Public Class bases_of_data
     Public Sub load_data() '''загрузка данных учеников
         ' Clear keeps the columns and drops the rows. DT stays the same object that is bound to
         ' the grid and to main.ycheniki, so both show the reloaded rows.
+        ' No cell may be in edit (EditOnEnter) while the rows are replaced, or Mono's grid drops the
+        ' reloaded rows.
+        DataGrid_names.CurrentCell = Nothing
         DT.Clear() ''''''''очистка переменой DT (во избежания копирования данных)
         SqlCom = New OleDbCommand("SELECT Spisok FROM [Ученики]", connection_to_bd) ''''задаём переменой SqlCom значения  выборки из столбика Spisok таблиц Ученики
         SqlCom.ExecuteNonQuery() ''''выполнения команды, выборка нужного столбика

@@ -2,6 +2,8 @@ Imports System.Collections.Concurrent
 Imports System.Reflection
 Imports System.Threading
 
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Runs every test step on one thread, as the program runs its forms (their default instances
 ''' belong to the thread that made them), and answers the modal windows that the steps open, in
@@ -13,6 +15,7 @@ Module Ui
     Private ReadOnly busy As New HashSet(Of Form)
     Private ui_thread As Thread
     Private answer_timer As Windows.Forms.Timer
+    Private failure As Exception
 
     ReadOnly Property Forms As My.MyProject.MyForms
         Get
@@ -36,9 +39,9 @@ Module Ui
             ui_thread.SetApartmentState(ApartmentState.STA)
             ui_thread.Start()
         End If
-        Dim failure As Exception = Nothing
         Dim done As New ManualResetEventSlim
         work.Add(Sub()
+                     failure = Nothing
                      answers.Clear()
                      For Each a In step_answers
                          answers.Enqueue(a)
@@ -46,7 +49,7 @@ Module Ui
                      Try
                          step_()
                      Catch ex As Exception
-                         failure = ex
+                         If failure Is Nothing Then failure = ex
                      End Try
                      done.Set()
                  End Sub)
@@ -64,6 +67,13 @@ Module Ui
         top.BeginInvoke(Sub()
                             Try
                                 answer(top)
+                            Catch ex As Exception
+                                ' A failed answer closes the open windows, so that the step ends.
+                                If failure Is Nothing Then failure = ex
+                                answers.Clear()
+                                For Each f As Form In Application.OpenForms.Cast(Of Form)().Where(Function(o) o.Modal).ToList()
+                                    f.DialogResult = DialogResult.Cancel
+                                Next
                             Finally
                                 busy.Remove(top)
                             End Try
@@ -90,6 +100,15 @@ Module Ui
             Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(ex.InnerException).Throw()
         End Try
     End Sub
+
+    ''' <summary>
+    ''' A form's private member, such as the name field and buttons that it adds on demand.
+    ''' </summary>
+    Function member(Of T)(owner As Object, name As String) As T
+        Dim flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+        Dim p As PropertyInfo = owner.GetType().GetProperty(name, flags)
+        Return CType(If(p IsNot Nothing, p.GetValue(owner), owner.GetType().GetField(name, flags).GetValue(owner)), T)
+    End Function
 
     Sub Click(target As Control)
         Raise(target, "OnClick")
