@@ -108,14 +108,14 @@ Public Class main
         path_to_reading = My.Computer.FileSystem.CurrentDirectory.ToString & "\Texts"
         Dim all_folders As String() = Directory.GetDirectories(path_to_reading)
         For Each folder In all_folders
-            collection.Nodes.Add(Replace(folder, path_to_reading & "\", ""))
+            collection.Nodes.Add(IO.Path.GetFileName(folder))
         Next
 
         For n As Integer = 0 To collection.Nodes.Count - 1
             ' The node text is the file name without ".txt", because collection_NodeMouseClick
             ' rebuilds the path from it.
             For Each file In Directory.GetFiles(path_to_reading & "\" & collection.Nodes(n).Text)
-                collection.Nodes(n).Nodes.Add(Replace(Replace(file, path_to_reading & "\" & collection.Nodes(n).Text & "\", ""), ".txt", ""))
+                collection.Nodes(n).Nodes.Add(Replace(IO.Path.GetFileName(file), ".txt", ""))
             Next
         Next
         bases_of_data.ShowDialog()
@@ -582,12 +582,12 @@ Public Class main
         collection.Nodes.Clear()
         Dim all_folders As String() = Directory.GetDirectories(path_to_reading)
         For Each folder In all_folders
-            collection.Nodes.Add(Replace(folder, path_to_reading & "\", ""))
+            collection.Nodes.Add(IO.Path.GetFileName(folder))
         Next
 
         For n As Integer = 0 To collection.Nodes.Count - 1
             For Each file In Directory.GetFiles(path_to_reading & "\" & collection.Nodes(n).Text)
-                collection.Nodes(n).Nodes.Add(Replace(Replace(file, path_to_reading & "\" & collection.Nodes(n).Text & "\", ""), ".txt", ""))
+                collection.Nodes(n).Nodes.Add(Replace(IO.Path.GetFileName(file), ".txt", ""))
             Next
         Next
     End Sub

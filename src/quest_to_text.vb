@@ -64,6 +64,9 @@ Public Class quest_to_text
 
     Private Sub ozenka()
         block_ozenki.ShowDialog()
+        ' The grading window closes this one too, but Mono does not end a modal window that is
+        ' closed while another is shown over it, so it is closed here once grading is over.
+        Me.Close()
     End Sub
 
     Private Sub pb_ok_mouse_enter(sender As Object, e As EventArgs) Handles pb_ok.MouseEnter

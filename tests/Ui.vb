@@ -16,6 +16,7 @@ Module Ui
     Private ui_thread As Thread
     Private answer_timer As Windows.Forms.Timer
     Private failure As Exception
+    Private abandon As Boolean
 
     ReadOnly Property Forms As My.MyProject.MyForms
         Get
@@ -53,14 +54,21 @@ Module Ui
                      End Try
                      done.Set()
                  End Sub)
-        If Not done.Wait(TimeSpan.FromSeconds(60)) Then Throw New TimeoutException("The step did not end: a window waits for an answer.")
+        If Not done.Wait(TimeSpan.FromSeconds(20)) Then
+            ' The open windows are closed, so that the next tests can run.
+            abandon = True
+            done.Wait(TimeSpan.FromSeconds(20))
+            abandon = False
+            Throw New TimeoutException("The step did not end: a window waits for an answer.")
+        End If
         If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
         Assert.Empty(answers)
     End Sub
 
     Private Sub answer_top_form(sender As Object, e As EventArgs)
-        If answers.Count = 0 Then Return
         Dim top As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
+        If abandon AndAlso top IsNot Nothing Then top.DialogResult = DialogResult.Cancel
+        If answers.Count = 0 Then Return
         If top Is Nothing OrElse busy.Contains(top) Then Return
         Dim answer As Action(Of Form) = answers.Dequeue()
         busy.Add(top)
