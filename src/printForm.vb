@@ -1,5 +1,10 @@
 Public Class printForm
 
+    Private Sub printForm_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
+        ' Each time the window opens, the preview draws the document afresh from the zeroed totals.
+        If Visible Then PrintPreviewControl1.InvalidatePreview()
+    End Sub
+
     Private Sub numberlist_ValueChanged(sender As Object, e As EventArgs) Handles numberlist.ValueChanged
         PrintPreviewControl1.StartPage = numberlist.Value - 1
     End Sub
@@ -9,6 +14,8 @@ Public Class printForm
         ' the preview. The page count found by the preview is kept.
         Dim pages As Decimal = numberlist.Maximum
         zero_totals()
+        ' Mono's preview leaves its own print controller on the document, which prints to the screen.
+        doc_for_print.PrintController = New Printing.StandardPrintController
         doc_for_print.Print()
         numberlist.Maximum = pages
     End Sub

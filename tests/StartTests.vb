@@ -6,6 +6,7 @@ Public Class StartTests
         File.WriteAllBytes(list, {})
         Dim listed As String() = Nothing
         Try
+            Run(Sub() Forms.main = Nothing)
             Run(Sub() Forms.main.Show(),
                 Sub(f)
                     Assert.Same(Forms.bases_of_data, f)
