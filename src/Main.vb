@@ -119,6 +119,8 @@ Public Class main
             Next
         Next
         bases_of_data.ShowDialog()
+        ' Mono leaves this window disabled after a dialog shown from its Load handler.
+        Me.Enabled = True
     End Sub
 
 
@@ -505,7 +507,9 @@ Public Class main
     Private Sub name_pb_Click(sender As System.Object, e As System.EventArgs) Handles name_pb.Click
         Dim uri As System.Uri
         uri = New System.Uri("http://reading-program.example/")
-        System.Diagnostics.Process.Start(uri.ToString())
+        ' The address goes to the desktop's opener: Mono's shell-execute of a URL fails even where
+        ' xdg-open is installed.
+        System.Diagnostics.Process.Start("xdg-open", uri.ToString())
     End Sub
     Dim prim As New System.Media.SoundPlayer With {.Stream = My.Resources.receive}
     Private Sub name_pb_MouseEnter(sender As Object, e As System.EventArgs) Handles name_pb.MouseEnter

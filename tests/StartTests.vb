@@ -13,7 +13,10 @@ Public Class StartTests
                     listed = Forms.bases_of_data.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray()
                     Click(Forms.bases_of_data.PictureBox10)
                 End Sub)
-            Run(Sub() Assert.True(Forms.main.Visible))
+            Run(Sub()
+                    Assert.True(Forms.main.Visible)
+                    Assert.True(Forms.main.Enabled)
+                End Sub)
         Finally
             File.Delete(list)
         End Try
