@@ -13,11 +13,7 @@ Public Class ListTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        ' The lists window reopens its chosen list each time it is shown, so none stays chosen.
-        Run(Sub() Forms.bases_of_data.ListView1.SelectedItems.Clear())
-        For Each name In made
-            File.Delete(list_path(name))
-        Next
+        remove_lists(made.ToArray())
     End Sub
 
     Private Function grid_names() As String()

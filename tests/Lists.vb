@@ -63,6 +63,17 @@ Module Lists
     End Sub
 
     ''' <summary>
+    ''' Deletes the lists that a test made. The lists window reopens its chosen list each time
+    ''' it is shown, so none stays chosen.
+    ''' </summary>
+    Sub remove_lists(ParamArray names As String())
+        Run(Sub() Forms.bases_of_data.ListView1.SelectedItems.Clear())
+        For Each name In names
+            File.Delete(list_path(name))
+        Next
+    End Sub
+
+    ''' <summary>
     ''' Chooses a list in the lists window, which opens it.
     ''' </summary>
     Sub choose_list(name As String)

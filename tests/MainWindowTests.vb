@@ -60,13 +60,12 @@ Public Class MainWindowTests
                     Click(window.PictureBox11)
                     Application.DoEvents()
                     Assert.True(window.IsDisposed)
-                    Forms.bases_of_data.ListView1.SelectedItems.Clear()
                 End Sub,
                 Reply("Вы действительно хотите закрыть программу?", DialogResult.No),
                 Reply("Вы действительно хотите закрыть программу?", DialogResult.Yes))
             Assert.Equal(ConnectionState.Closed, connection_to_bd.State)
         Finally
-            File.Delete(list_path("Список выхода"))
+            remove_lists("Список выхода")
         End Try
     End Sub
 End Class

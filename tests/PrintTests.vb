@@ -7,8 +7,7 @@ Public Class PrintTests
     Private Const list As String = "Список отчёта"
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Run(Sub() Forms.bases_of_data.ListView1.SelectedItems.Clear())
-        File.Delete(list_path(list))
+        remove_lists(list)
     End Sub
 
     Private Sub open_list(ParamArray rows As String()())

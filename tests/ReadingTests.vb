@@ -25,8 +25,7 @@ Public Class ReadingTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Run(Sub() Forms.bases_of_data.ListView1.SelectedItems.Clear())
-        File.Delete(list_path(list))
+        remove_lists(list)
         Directory.SetCurrentDirectory(Path.GetTempPath())
         Directory.Delete(folder, True)
     End Sub
