@@ -177,7 +177,9 @@ Public Class bases_of_data
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub DataGrid_names_RowHeaderMouseDoubleClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles DataGrid_names.RowHeaderMouseDoubleClick
+    Private Sub DataGrid_names_RowHeaderMouseDoubleClick(sender As Object, e As MouseEventArgs) Handles DataGrid_names.MouseDoubleClick
+        Dim hit As DataGridView.HitTestInfo = DataGrid_names.HitTest(e.X, e.Y) ''' Mono raises no RowHeaderMouseDoubleClick, so the row header is found here
+        If hit.Type <> DataGridViewHitTestType.RowHeader Then Exit Sub
         Dim MSG_for_delete As MsgBoxResult '''для запрашиваения информации для удаления строки
         MSG_for_delete = MsgBox("Удалить строку?", MsgBoxStyle.YesNo, "Удаление") ''''определяем 
         If MSG_for_delete = MsgBoxResult.No Then Exit Sub ''''''если ответ НЕТ то происходит выход из процедуры
@@ -188,7 +190,7 @@ Public Class bases_of_data
                     ' Rows are matched by the Spisok text, not by Код, so every pupil with the
                     ' same name as the clicked row is deleted at once.
                     SqlCom = New System.Data.OleDb.OleDbCommand("DELETE FROM [Ученики] " & " WHERE (Spisok=?)", connection_to_bd) ''записываемое значение столбика и номер строки по которым происходит определение
-                    SqlCom.Parameters.AddWithValue("?", DataGrid_names.Item(0, e.RowIndex).Value)
+                    SqlCom.Parameters.AddWithValue("?", DataGrid_names.Item(0, hit.RowIndex).Value)
                     ''' состоит из удаление (SQL комаднда) и поиск по  столбику под номером 0 и  по номеру выделенной строки
                     SqlCom.ExecuteNonQuery() '''исполнение команд
                     load_data() ''''загрузка данных (+сортировка)

@@ -110,7 +110,7 @@ Public Class ListTests
 
     <Fact>
     Sub Pupils_are_added_only_to_an_open_list_and_deleted_after_confirmation()
-        make("Список учеников", {}, {"Петров"})
+        make("Список учеников", {}, {"Петров"}, {"Сидоров"})
         connection_to_bd.Close()
         connection_to_bd.ConnectionString = Nothing
         in_lists(Sub()
@@ -121,12 +121,21 @@ Public Class ListTests
                      Click(Forms.bases_of_data.PictureBox11)
                      member(Of TextBox)(Forms.bases_of_data, "text_field_2").Text = "Андреев"
                      Click(member(Of PictureBox)(Forms.bases_of_data, "pb_ok_2"))
-                     Assert.Equal({"Андреев", "Петров"}, grid_names())
-                     Raise(Forms.bases_of_data.DataGrid_names, "OnRowHeaderMouseDoubleClick", New DataGridViewCellMouseEventArgs(-1, 1, 0, 0, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)))
-                     Assert.Equal({"Андреев"}, grid_names())
+                     Assert.Equal({"Андреев", "Петров", "Сидоров"}, grid_names())
+                     ' Mono raises only the grid's own double-click, on the name cell or on the row header.
+                     Dim grid As DataGridView = Forms.bases_of_data.DataGrid_names
+                     Dim row As Rectangle = grid.GetRowDisplayRectangle(1, True)
+                     Dim double_click = Sub(x As Integer) Raise(grid, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, x, row.Y + row.Height \ 2, 0))
+                     double_click(row.X + grid.RowHeadersWidth + 10)
+                     double_click(row.X + grid.RowHeadersWidth \ 2)
+                     Assert.Equal({"Андреев", "Петров", "Сидоров"}, grid_names())
+                     double_click(row.X + grid.RowHeadersWidth \ 2)
+                     Assert.Equal({"Андреев", "Сидоров"}, grid_names())
+                     Assert.Equal(2, Forms.main.ycheniki.Items.Count)
                  End Sub,
+                 Reply("Удалить строку?", DialogResult.No),
                  Reply("Удалить строку?", DialogResult.Yes))
-        Assert.Equal({"Андреев"}, query("Список учеников", "SELECT Spisok FROM Ученики"))
+        Assert.Equal({"Сидоров", "Андреев"}, query("Список учеников", "SELECT Spisok FROM Ученики"))
     End Sub
 
     <Fact>
