@@ -35,7 +35,13 @@ Public Class PrintTests
     <Fact>
     Sub The_preview_counts_each_pupil_and_sums_the_results()
         open_list({"Васильев", Nothing}, {"Антонов", "90_4/5_5_temp/norma_sposob/slova_oshib/bez"}, {"Борисов", "60_3/5_4_temp/nije_sposob/slogi_oshib/odin_vid/propysk"})
+        ' Every page is drawn landscape, also when the report is opened again.
+        Dim shapes As New List(Of Boolean)
+        Dim page_shape As Drawing.Printing.PrintPageEventHandler = Sub(s, e) shapes.Add(e.PageBounds.Width > e.PageBounds.Height AndAlso e.PageSettings.Bounds.Width > e.PageSettings.Bounds.Height)
+        AddHandler doc_for_print.PrintPage, page_shape
+        report(Sub() Assert.Equal(3, count_names))
         report(Sub()
+                   Assert.Equal({True, True}, shapes)
                    Assert.Equal({3, 1, 150, 9}, {count_names, osut, summ_slov, summ_ozenok})
                    Assert.Equal({1, 1, 0}, {nije_norm, norm, vishe_norm})
                    Assert.Equal({0, 1, 0, 1}, {bykvi, slogi, slovaislogi, slova})
@@ -43,6 +49,7 @@ Public Class PrintTests
                    Assert.Equal({1, 1, 0, 0}, {kolPyat, kolChet, koltro, koldvo})
                    Assert.Equal(1D, Forms.printForm.numberlist.Maximum)
                End Sub)
+        RemoveHandler doc_for_print.PrintPage, page_shape
     End Sub
 
     <Fact>
