@@ -1,7 +1,6 @@
 Public Class printForm
 
     Private Sub printForm_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
-        ' Each time the window opens, the preview draws the document afresh from the zeroed totals.
         If Not Visible Then Exit Sub
         ' Mono's preview draws each page in its paper's own shape and ignores Landscape, so a
         ' landscape page is asked for with the paper turned, and Landscape is switched off.
@@ -9,6 +8,7 @@ Public Class printForm
             If .Landscape AndAlso .PaperSize.Height > .PaperSize.Width Then .PaperSize = New Printing.PaperSize(.PaperSize.PaperName, .PaperSize.Height, .PaperSize.Width)
             .Landscape = False
         End With
+        ' Each time the window opens, the preview draws the document afresh from the zeroed totals.
         PrintPreviewControl1.InvalidatePreview()
     End Sub
 

@@ -120,7 +120,8 @@ Module printModule
         Dim sep_prav As SizeF = ev.Graphics.MeasureString("Верных ответов", printFont)
         Dim sep_ozenka As SizeF = ev.Graphics.MeasureString("Оценка", printFont)
 
-        ' A paper that printForm has turned is landscape already; turning its bounds again would let rows run off the page.
+        ' A paper that printForm has turned is landscape already; turning its bounds again would let
+        ' rows run off the page.
         If ev.PageSettings.PaperSize.Height > ev.PageSettings.PaperSize.Width Then ev.PageSettings.Landscape = True
 
         Dim left_margin As Integer = 0
