@@ -47,6 +47,7 @@ Public Class bases_of_data
             MsgBox("Некорректное имя базы данных, либо  б/д с таким именем уже существует.", MsgBoxStyle.OkOnly, "Ошибка создания базы данных")
             Return
         End Try
+        cat.ActiveConnection.Close() ''' Create leaves the catalog connected to the new file, which would keep it open
         '''подключение к  созданной базе
         con = New System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & start_path & "\" & text_field.Text & ".mdb")
         ' This connection is only used to add the table and is closed again. It does not replace
@@ -109,6 +110,7 @@ Public Class bases_of_data
             load_data()
             text_field_2.Text = Nothing
         Catch ex As Exception
+            MsgBox("Не удалось добавить ученика.", MsgBoxStyle.OkOnly, "Ошибка")
         End Try
     End Sub
     Private Sub refresh_base()
@@ -195,6 +197,7 @@ Public Class bases_of_data
                     SqlCom.ExecuteNonQuery() '''исполнение команд
                     load_data() ''''загрузка данных (+сортировка)
                 Catch ex As Exception
+                    MsgBox("Не удалось удалить ученика.", MsgBoxStyle.OkOnly, "Ошибка")
                 End Try
             Case MsgBoxResult.No  ''' выход из меню запроса по омолчанию
         End Select
@@ -254,8 +257,8 @@ Public Class bases_of_data
             Case MsgBoxResult.Yes '''если ответ Да то удаление базы 
                 Dim query_select As String = start_path & "\" & ListView1.SelectedItems(0).Text.ToString & ".mdb"
                 ' Jet keeps the .mdb file open while connected, so the connection is closed before
-                ' the delete. It is closed even when the list being deleted is not the open one.
-                connection_to_bd.Close() ''закрываем подключение к базе данных
+                ' the delete when the list being deleted is the open one.
+                If connection_to_bd.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & query_select Then connection_to_bd.Close() ''закрываем подключение к базе данных
                 System.IO.File.Delete(query_select) ''удаляем базу данных
                 refresh_base() ''' обновляеи листView
             Case MsgBoxResult.No  ''' выход из меню запроса
@@ -310,21 +313,22 @@ Public Class bases_of_data
     Private Sub pb_ok_rename_Click(sender As Object, e As EventArgs) Handles pb_ok_rename.Click
         Dim old_path As String = string_rename ''задание путя не переименованного
         Dim new_path As String '''задание пути переименованного
-        ' An open connection keeps the file locked, so it is closed before the rename and then
-        ' reopened at the new path.
-        If connection_to_bd.State = ConnectionState.Open Then ''''есть ли подключение к базе
+        ' When the list being renamed is the open one, its connection keeps the file locked, so it
+        ' is closed before the rename and then reopened at the new path.
+        If connection_to_bd.State = ConnectionState.Open AndAlso connection_to_bd.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & old_path Then ''''есть ли подключение к базе
             connection_to_bd.Close() ''''закрытое подключение
             Try
                 new_path = text_field_rename.Text.ToString & ".mdb" ''задание переименованного пути
                 ' RenameFile takes a bare file name as the new name, not a full path. It throws if
                 ' the name has path characters or the target already exists, and the catch then
-                ' just closes the overlay.
+                ' reopens the list and closes the overlay.
                 My.Computer.FileSystem.RenameFile(old_path, new_path) ''переименование 
                 connection_to_bd = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & start_path & "\" & new_path)
                 connection_to_bd.Open()
                 load_data()
                 refresh_base()
             Catch ex As Exception  ''при откртом подключения и получения ,при подключённой базе
+                If connection_to_bd.State <> ConnectionState.Open Then connection_to_bd.Open()
                 Me.Controls.Remove(text_field_rename) ''убирание елемента
                 Me.Controls.Remove(pb_ok_rename) ''убирание елемента
                 Me.Controls.Remove(pb_back_rename) ''убирание елемента
@@ -395,6 +399,7 @@ Public Class bases_of_data
         ' Image 1 marks the open list; all others were reset to image 0 just above.
         ListView1.SelectedItems(0).ImageIndex = 1
         ''' подключения новой базы
+        connection_to_bd.Close() ''' the list opened before is closed, or its file stays held open
         connection_to_bd = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & query_select)
         connection_to_bd.Open()
         load_data() ''основная функция 

@@ -5,14 +5,18 @@ Imports Mono.Data.Sqlite
 Namespace Global.ADOX
 
     Public Class Catalog
+        Public Property ActiveConnection As SqliteConnection
 
         ''' <summary>
-        ''' Like Jet, it throws when the file already exists or cannot be made.
+        ''' Like Jet, it throws when the file already exists or cannot be made. Like ADOX, it leaves
+        ''' the catalog connected to the new file.
         ''' </summary>
         Public Sub Create(connection_string As String)
             Dim path As String = Global.System.Data.OleDb.OleDbConnection.data_source(connection_string)
             If IO.File.Exists(path) Then Throw New IO.IOException("The database already exists: " & path)
             SqliteConnection.CreateFile(path)
+            ActiveConnection = New SqliteConnection(New SqliteConnectionStringBuilder With {.DataSource = path}.ToString())
+            ActiveConnection.Open()
         End Sub
     End Class
 End Namespace

@@ -100,7 +100,7 @@ Namespace Global.System.Data.OleDb
         End Sub
 
         Public Function Fill(table As DataTable) As Integer
-            Using adapter As New SqliteDataAdapter(select_command.sqlite_command())
+            Using command As SqliteCommand = select_command.sqlite_command(), adapter As New SqliteDataAdapter(command)
                 Return adapter.Fill(table)
             End Using
         End Function

@@ -23,6 +23,7 @@ Public Class ListTests
     <Fact>
     Sub Choosing_a_list_opens_it_with_its_pupils_and_tests()
         make("Список открытия", {"Осень", "Весна"}, {"Петров", Nothing, Nothing}, {"Антонов", Nothing, Nothing})
+        make("Другой список", {}, {"Яковлев"})
         in_lists(Sub()
                      choose_list("Список открытия")
                      Assert.Equal(1, Forms.bases_of_data.ListView1.SelectedItems(0).ImageIndex)
@@ -30,6 +31,10 @@ Public Class ListTests
                      Assert.Equal(2, Forms.main.ycheniki.Items.Count)
                      Assert.Equal({"Осень", "Весна"}, Forms.main.thema.Items.Cast(Of String))
                      Assert.Equal("Весна", Forms.main.thema.Text)
+                     Dim first = connection_to_bd
+                     choose_list("Другой список")
+                     Assert.Equal(ConnectionState.Closed, first.State)
+                     Assert.Equal({"Яковлев"}, grid_names())
                  End Sub)
     End Sub
 
@@ -83,6 +88,10 @@ Public Class ListTests
                      Assert.Equal(ConnectionState.Open, connection_to_bd.State)
                      Assert.EndsWith("Новое имя.mdb", connection_to_bd.ConnectionString)
                      Assert.Equal({"Петров"}, grid_names())
+                     choose_list("Новое имя")
+                     rename_list("Новое имя", "Закрытый")
+                     Assert.Equal(ConnectionState.Open, connection_to_bd.State)
+                     Assert.EndsWith("Новое имя.mdb", connection_to_bd.ConnectionString)
                      choose_list("Закрытый")
                      connection_to_bd.Close()
                      rename_list("Закрытый", "Переименованный")
