@@ -32,9 +32,15 @@ Public Class main
     Private Sub pb_ok_Click(sender As Object, e As System.EventArgs) Handles pb_ok.Click
 
         ' The new test becomes a column of Ученики named after the entered text. The name is
-        ' quoted in the statement, so single quotes are removed from it.
-        Dim new_pr As New OleDb.OleDbCommand("ALTER TABLE [Ученики] ADD '" & Replace(text_field.Text, "'", "") & "' STRING)", connection_to_bd)
-        new_pr.ExecuteNonQuery()
+        ' placed in brackets, so "]" is removed from it. A name that is taken or invalid gives
+        ' the error message, and the field stays so the name can be changed.
+        Dim new_pr As New OleDb.OleDbCommand("ALTER TABLE [Ученики] ADD [" & Replace(text_field.Text, "]", "") & "] STRING", connection_to_bd)
+        Try
+            new_pr.ExecuteNonQuery()
+        Catch ex As Exception
+            MsgBox("Некорректное имя проверки, либо проверка с таким именем уже существует.", MsgBoxStyle.OkOnly, "Ошибка")
+            Return
+        End Try
         bases_of_data.load_data()
         Try
             ' Only pb_back is still a direct child of the form, because the other three were
@@ -459,7 +465,7 @@ Public Class main
                     new_pr.ExecuteNonQuery()
                     bases_of_data.load_data()
                 Catch ex As Exception
-
+                    MsgBox("Не удалось удалить проверку.", Title:="Ошибка")
                 End Try
             End If
         End If

@@ -64,13 +64,11 @@ Namespace Global.System.Data.OleDb
         End Function
 
         ''' <summary>
-        ''' The statement as written, less an unmatched ")" at its end, with the values bound to the
-        ''' "?" markers in the order they were added, as OLE DB binds them.
+        ''' The statement as written, with the values bound to the "?" markers in the order they
+        ''' were added, as OLE DB binds them.
         ''' </summary>
         Friend Function sqlite_command() As SqliteCommand
-            Dim text As String = sql.TrimEnd()
-            If text.EndsWith(")") AndAlso text.Split("("c).Length < text.Split(")"c).Length Then text = text.Remove(text.Length - 1)
-            Dim command As New SqliteCommand(text, If(connection Is Nothing, Nothing, connection.sqlite))
+            Dim command As New SqliteCommand(sql, If(connection Is Nothing, Nothing, connection.sqlite))
             For Each value As Object In Parameters.values
                 command.Parameters.Add(New SqliteParameter With {.Value = value})
             Next

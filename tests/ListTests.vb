@@ -168,10 +168,16 @@ Public Class ListTests
                 Assert.False(Forms.main.Controls.Contains(back))
                 Assert.Equal({"Осень", "Зима"}, Forms.main.thema.Items.Cast(Of String))
                 Assert.Equal("Зима", Forms.main.thema.Text)
+                Click(Forms.main.PictureBox1)
+                member(Of TextBox)(Forms.main, "text_field").Text = "Зима"
+                Click(member(Of PictureBox)(Forms.main, "pb_ok"))
+                Assert.True(Forms.main.Controls.Contains(back))
+                Click(member(Of PictureBox)(Forms.main, "pb_cancel"))
                 Forms.main.thema.SelectedIndex = 0
                 Click(Forms.main.PictureBox6)
                 Assert.Equal({"Зима"}, Forms.main.thema.Items.Cast(Of String))
             End Sub,
+            Reply("Некорректное имя проверки, либо проверка с таким именем уже существует."),
             Reply("Удалить столбец из базы даных?", DialogResult.Yes))
     End Sub
 
