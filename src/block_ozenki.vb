@@ -256,7 +256,10 @@ Public Class block_ozenki
                     SqlCom.Parameters.AddWithValue("?", main.ycheniki.Text)
                     SqlCom.ExecuteNonQuery()
                     main.ycheniki_SelectedIndexChanged(Nothing, Nothing)
-                Catch
+                Catch ex As Exception
+                    ' Both windows stay open, so the results are not lost without notice.
+                    MsgBox("Не удалось сохранить результаты!", , "Ошибка")
+                    Exit Sub
                 End Try
 
             End If

@@ -35,8 +35,9 @@ Public Class quest_to_text
                 ' Reloads the selected pupil on the main form so it shows the value just saved.
                 main.ycheniki_SelectedIndexChanged(Nothing, Nothing)
 
-            Catch
-
+            Catch ex As Exception
+                MsgBox("Не удалось сохранить результаты!", MsgBoxStyle.OkOnly, "Ошибка")
+                Exit Sub
             End Try
         End If
 

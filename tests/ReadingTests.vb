@@ -95,6 +95,9 @@ Public Class ReadingTests
                 read(30, "Лиса шла - по лесу")
                 Assert.Equal("00:00", Forms.main.time_box.Text)
                 Assert.Equal("Скорость чтения 8 слов/мин., верных ответов 1/2, оценка 5", Forms.main.Label1.Text)
+                ' A save that fails says so and keeps the grading window.
+                connection_to_bd.Close()
+                read(60, "Лиса шла")
             End Sub,
             Sub(f)
                 Assert.Same(Forms.quest_to_text, f)
@@ -113,7 +116,22 @@ Public Class ReadingTests
                 Forms.block_ozenki.ozen.Text = "5"
                 Click(Forms.block_ozenki.PictureBox10)
             End Sub,
-            Reply("Сохранить результаты?", DialogResult.Yes))
+            Reply("Сохранить результаты?", DialogResult.Yes),
+            Sub(f)
+                Click(Forms.quest_to_text.PictureBox10)
+                Click(Forms.quest_to_text.PictureBox10)
+            End Sub,
+            Sub(f)
+                Forms.block_ozenki.ozen.Text = "4"
+                Click(Forms.block_ozenki.PictureBox10)
+            End Sub,
+            Reply("Сохранить результаты?", DialogResult.Yes),
+            Reply("Не удалось сохранить результаты!"),
+            Sub(f)
+                Assert.Same(Forms.block_ozenki, f)
+                Click(Forms.block_ozenki.PictureBox11)
+            End Sub,
+            Reply("Прервать проверку?", DialogResult.Yes))
         Assert.Equal("8_1/2_5_sposob/slova_temp/vishe_oshib/odin_vid/poterya", cell("Антонов"))
     End Sub
 
