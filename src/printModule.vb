@@ -302,6 +302,7 @@ Module printModule
             ' has already been drawn and counted, so the next page starts after it.
             If current_coord.Y > ev.PageSettings.Bounds.Height - 60 Then
                 ev.HasMorePages = True
+                local_count_names += 1
                 ' Raises printForm.numberlist.Maximum by one for each extra page requested.
                 printForm.numberlist.Maximum += 1
                 ' Skips the totals and summary and goes straight to the thick frame, so those
