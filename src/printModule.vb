@@ -10,7 +10,7 @@ Module printModule
     Public printFont As New Font("Times New Roman", 9)
     Public printFont_title As New Font("Times New Roman", 16)
     Public WithEvents doc_for_print As New Printing.PrintDocument
-    Public thin_pen As New Pen(Brushes.Black, 2)
+    Public thick_pen As New Pen(Brushes.Black, 2)
 
     Dim SqlCom As OleDb.OleDbCommand
     Dim DT As New DataTable
@@ -125,27 +125,21 @@ Module printModule
         If ev.PageSettings.PaperSize.Height > ev.PageSettings.PaperSize.Width Then ev.PageSettings.Landscape = True
 
         Dim left_margin As Integer = 0
-        Dim lines_count As Integer
         Dim coord_y_first As Integer
-        Dim current_coord_y As Integer
 
-        lines_count = 0
         left_margin = 60
         coord_y_first = 120
-        current_coord_y = coord_y_first
-
-        Dim text As String = Nothing
 
         Dim page_width As Integer = 648
         Dim page_height As Integer = 1053
 
-        ' In landscape, row_height serves as the horizontal cell width and column_width as the
-        ' vertical row height: 1053 / 27 = 39 and 648 / 36 = 18.
-        Dim row_height As Double = page_height / 27
-        Dim column_width As Double = page_width / 36
+        ' In landscape the table runs along the paper's long side, so the cells are 1053 / 27 = 39
+        ' wide and the rows 648 / 36 = 18 high.
+        Dim cell_width As Double = page_height / 27
+        Dim row_height As Double = page_width / 36
 
         ' Seven rows of 18, i.e. 126, hold the three-tier header.
-        Dim head_height As Double = column_width * 7
+        Dim head_height As Double = row_height * 7
 
         ev.Graphics.DrawString("Проверка техники чтения в ______   классе      Учитель ______________________________  Дата ____________", printFont, Brushes.Black, New Point(left_margin, coord_y_first - 60))
 
@@ -156,18 +150,18 @@ Module printModule
         title_rect = New Rectangle(New Point(left_margin, coord_y_first), New Size(page_height, head_height))
         'num
         Dim num_rect As Rectangle
-        num_rect = New Rectangle(New Point(left_margin, coord_y_first), New Size(row_height, head_height))
+        num_rect = New Rectangle(New Point(left_margin, coord_y_first), New Size(cell_width, head_height))
 
         ev.Graphics.DrawString("№", printFont, Brushes.Black, num_rect.Location + New Point(num_rect.Width / 2 - num_size.Width / 2, num_rect.Height / 2 - num_size.Height / 2))
         'familia
         Dim familia_rect As Rectangle
-        familia_rect = New Rectangle(num_rect.Location + New Point(row_height, 0), New Size(7 * row_height, head_height))
+        familia_rect = New Rectangle(num_rect.Location + New Point(cell_width, 0), New Size(7 * cell_width, head_height))
         ev.Graphics.DrawString("ФИ Ученика", printFont, Brushes.Black, familia_rect.Location + New Point(familia_rect.Width / 2 - familia_size.Width / 2, familia_rect.Height / 2 - familia_size.Height / 2))
         'Темп
         Dim temp_rect As Rectangle
         ' Starts one row below the top, leaving that tier for the "Темп" label that spans speed
         ' plus the three bands.
-        temp_rect = New Rectangle(familia_rect.Location + New Point(7 * row_height, column_width), New Size(2 * row_height, head_height - column_width))
+        temp_rect = New Rectangle(familia_rect.Location + New Point(7 * cell_width, row_height), New Size(2 * cell_width, head_height - row_height))
         Dim format As New StringFormat
         format.FormatFlags = StringFormatFlags.DirectionVertical
         ' Text drawn with DirectionVertical is turned on its side, so measured Height centres it
@@ -175,72 +169,72 @@ Module printModule
         ev.Graphics.DrawString("слов в минуту" & vbNewLine & "Количество", printFont, Brushes.Black, temp_rect.Location + New Point(temp_rect.Width / 2 - sep_temp_word.Height / 2, temp_rect.Height / 2 - sep_temp_word.Width / 2), format)
         'Ниже нормы
         Dim nize_rect As Rectangle
-        nize_rect = New Rectangle(temp_rect.Location + New Point(2 * row_height, 0), New Size(row_height, head_height - column_width))
+        nize_rect = New Rectangle(temp_rect.Location + New Point(2 * cell_width, 0), New Size(cell_width, head_height - row_height))
 
         ev.Graphics.DrawString("Ниже нормы", printFont, Brushes.Black, nize_rect.Location + New Point(nize_rect.Width / 2 - sep_nije_norm.Height / 2, nize_rect.Height / 2 - sep_nije_norm.Width / 2), format)
         'Норма
         Dim norma_rect As Rectangle
-        norma_rect = New Rectangle(nize_rect.Location + New Point(row_height, 0), New Size(row_height, head_height - column_width))
+        norma_rect = New Rectangle(nize_rect.Location + New Point(cell_width, 0), New Size(cell_width, head_height - row_height))
         ev.Graphics.DrawString("Норма", printFont, Brushes.Black, norma_rect.Location + New Point(norma_rect.Width / 2 - sep_norm.Height / 2, norma_rect.Height / 2 - sep_norm.Width / 2), format)
         'Выше нормы
         Dim vishe_rect As Rectangle
-        vishe_rect = New Rectangle(norma_rect.Location + New Point(row_height, 0), New Size(row_height, head_height - column_width))
+        vishe_rect = New Rectangle(norma_rect.Location + New Point(cell_width, 0), New Size(cell_width, head_height - row_height))
         ev.Graphics.DrawString("Выше нормы", printFont, Brushes.Black, vishe_rect.Location + New Point(vishe_rect.Width / 2 - sep_vishe_norm.Height / 2, vishe_rect.Height / 2 - sep_vishe_norm.Width / 2), format)
 
-        ' 5 * row_height / 2 centres the label over the two speed cells and three band cells.
-        ev.Graphics.DrawString("Темп", printFont, Brushes.Black, temp_rect.Location + New Point(5 * row_height / 2 - sep_tempa.Width / 2, -column_width / 2 - sep_tempa.Height / 2))
+        ' 5 * cell_width / 2 centres the label over the two speed cells and three band cells.
+        ev.Graphics.DrawString("Темп", printFont, Brushes.Black, temp_rect.Location + New Point(5 * cell_width / 2 - sep_tempa.Width / 2, -row_height / 2 - sep_tempa.Height / 2))
 
         ' The 12 looped cells start two rows down, so their bottoms line up with the header bottom
         ' at 126.
-        Dim coord As Point = vishe_rect.Location + New Point(row_height, column_width)
+        Dim coord As Point = vishe_rect.Location + New Point(cell_width, row_height)
 
-        ev.Graphics.DrawLine(Pens.Black, coord, coord + New Point(0, -2 * column_width))
+        ev.Graphics.DrawLine(Pens.Black, coord, coord + New Point(0, -2 * row_height))
         ' k follows head_rows: 0–3 reading method, 4–6 error counts, 7–11 error types.
         For k As Integer = 0 To 11 Step 1
-            Dim rect As Rectangle = New Rectangle(coord, New Size(row_height, head_height - 2 * column_width))
+            Dim rect As Rectangle = New Rectangle(coord, New Size(cell_width, head_height - 2 * row_height))
 
             If k = 0 Then
                 ' Centred over the four method cells, in the middle tier.
-                ev.Graphics.DrawString("Способ чтения", printFont, Brushes.Black, rect.Location + New Point(4 * rect.Width / 2 - sep_sposob_chtenia.Width / 2, -column_width - sep_sposob_chtenia.Height / 2))
+                ev.Graphics.DrawString("Способ чтения", printFont, Brushes.Black, rect.Location + New Point(4 * rect.Width / 2 - sep_sposob_chtenia.Width / 2, -row_height - sep_sposob_chtenia.Height / 2))
             End If
 
             If k = 4 Then
-                ev.Graphics.DrawString("Количество", printFont, Brushes.Black, rect.Location + New Point(3 * rect.Width / 2 - sep_kolvo.Width / 2, -column_width / 2 - sep_kolvo.Height / 2))
+                ev.Graphics.DrawString("Количество", printFont, Brushes.Black, rect.Location + New Point(3 * rect.Width / 2 - sep_kolvo.Width / 2, -row_height / 2 - sep_kolvo.Height / 2))
                 ' "Ошибки" spans the 3 count cells and 5 type cells in the top tier. "Количество"
                 ' sits below it over the 3 count cells.
-                ev.Graphics.DrawString("Ошибки", printFont, Brushes.Black, rect.Location + New Point(8 * rect.Width / 2 - sep_oshibki.Width / 2, -column_width / 2 - column_width - sep_oshibki.Height / 2))
+                ev.Graphics.DrawString("Ошибки", printFont, Brushes.Black, rect.Location + New Point(8 * rect.Width / 2 - sep_oshibki.Width / 2, -row_height / 2 - row_height - sep_oshibki.Height / 2))
             End If
 
 
             If k = 7 Then
-                ev.Graphics.DrawString("Виды ошибок", printFont, Brushes.Black, rect.Location + New Point(5 * rect.Width / 2 - sep_vid.Width / 2, -column_width / 2 - sep_vid.Height / 2))
+                ev.Graphics.DrawString("Виды ошибок", printFont, Brushes.Black, rect.Location + New Point(5 * rect.Width / 2 - sep_vid.Width / 2, -row_height / 2 - sep_vid.Height / 2))
             End If
 
             ev.Graphics.DrawRectangle(Pens.Black, rect)
             ev.Graphics.DrawString(head_rows(k), printFont, Brushes.Black, rect.Location + New Point(rect.Width / 2 - head_Size(k).Height / 2, rect.Height / 2 - head_Size(k).Width / 2), format)
 
-            coord += New Point(row_height, 0)
+            coord += New Point(cell_width, 0)
 
             If k = 3 Then
-                ev.Graphics.DrawLine(Pens.Black, coord, coord + New Point(0, -2 * column_width))
+                ev.Graphics.DrawLine(Pens.Black, coord, coord + New Point(0, -2 * row_height))
                 ' After the method cells, this draws a divider up to the top and a line under
                 ' "Ошибки" across its 8 cells.
-                ev.Graphics.DrawLine(Pens.Black, coord + New Point(0, -column_width), coord + New Point(8 * row_height, -column_width))
+                ev.Graphics.DrawLine(Pens.Black, coord + New Point(0, -row_height), coord + New Point(8 * cell_width, -row_height))
             ElseIf k = 6 Then
                 ' Separates the count group from the type group in the middle tier only.
-                ev.Graphics.DrawLine(Pens.Black, coord + New Point(0, -column_width), coord)
+                ev.Graphics.DrawLine(Pens.Black, coord + New Point(0, -row_height), coord)
             End If
         Next
         ' Shifted up two rows so this column spans the full header height.
-        Dim general_name_rect As Rectangle = New Rectangle(coord - New Point(0, 2 * column_width), New Size(row_height, head_height))
-        ev.Graphics.DrawString("Верных ответов", printFont, Brushes.Black, general_name_rect.Location + New Point(general_name_rect.Width / 2 - sep_prav.Height / 2, general_name_rect.Height / 2 - sep_prav.Width / 2), format)
+        Dim prav_rect As Rectangle = New Rectangle(coord - New Point(0, 2 * row_height), New Size(cell_width, head_height))
+        ev.Graphics.DrawString("Верных ответов", printFont, Brushes.Black, prav_rect.Location + New Point(prav_rect.Width / 2 - sep_prav.Height / 2, prav_rect.Height / 2 - sep_prav.Width / 2), format)
 
-        coord += New Point(row_height, 0)
+        coord += New Point(cell_width, 0)
 
-        Dim prav_rect As Rectangle = New Rectangle(coord, New Size(row_height, head_height))
-        ' prav_rect only positions the label. The grade column's borders come from the thick
+        Dim ozenka_rect As Rectangle = New Rectangle(coord, New Size(cell_width, head_height))
+        ' ozenka_rect only positions the label. The grade column's borders come from the thick
         ' frames.
-        ev.Graphics.DrawString("Оценка", printFont, Brushes.Black, prav_rect.Location - New Point(0, 2 * column_width) + New Point(prav_rect.Width / 2 - sep_ozenka.Height / 2, prav_rect.Height / 2 - sep_ozenka.Width / 2), format)
+        ev.Graphics.DrawString("Оценка", printFont, Brushes.Black, ozenka_rect.Location - New Point(0, 2 * row_height) + New Point(ozenka_rect.Width / 2 - sep_ozenka.Height / 2, ozenka_rect.Height / 2 - sep_ozenka.Width / 2), format)
 
         ev.Graphics.DrawRectangle(Pens.Black, title_rect)
         ev.Graphics.DrawRectangle(Pens.Black, num_rect)
@@ -250,12 +244,12 @@ Module printModule
         ev.Graphics.DrawRectangle(Pens.Black, nize_rect)
         ev.Graphics.DrawRectangle(Pens.Black, norma_rect)
         ev.Graphics.DrawRectangle(Pens.Black, vishe_rect)
-        ev.Graphics.DrawRectangle(Pens.Black, general_name_rect)
+        ev.Graphics.DrawRectangle(Pens.Black, prav_rect)
 
 
-        ' thin_pen is 2 wide, heavier than the 1-wide Pens.Black used for cells, and marks outer
+        ' thick_pen is 2 wide, heavier than the 1-wide Pens.Black used for cells, and marks outer
         ' and group borders.
-        ev.Graphics.DrawRectangle(thin_pen, title_rect)
+        ev.Graphics.DrawRectangle(thick_pen, title_rect)
 
         Dim current_coord As New Point(left_margin, coord_y_first + head_height)
 
@@ -291,23 +285,23 @@ Module printModule
 
 
             Try
-                draw_row(ev.Graphics, current_coord, row_height, column_width, temp)
+                draw_row(ev.Graphics, current_coord, cell_width, row_height, temp)
             Catch ex As Exception
 
             End Try
 
-            current_coord += New Point(0, column_width)
+            current_coord += New Point(0, row_height)
 
-            ' Keeps a 60-unit bottom margin, matching left_margin. The row that crosses the line
+            ' Keeps a bottom margin as wide as left_margin. The row that crosses the line
             ' has already been drawn and counted, so the next page starts after it.
-            If current_coord.Y > ev.PageSettings.Bounds.Height - 60 Then
+            If current_coord.Y > ev.PageSettings.Bounds.Height - left_margin Then
                 ev.HasMorePages = True
                 local_count_names += 1
                 ' Raises printForm.numberlist.Maximum by one for each extra page requested.
                 printForm.numberlist.Maximum += 1
                 ' Skips the totals and summary and goes straight to the thick frame, so those
                 ' appear only on the page where the list ends.
-                GoTo 1
+                GoTo thick_frames
             Else
                 ev.HasMorePages = False
                 local_count_names += 1
@@ -317,18 +311,18 @@ Module printModule
         Next
 
         Try
-            draw_row_itog(ev.Graphics, current_coord, row_height, column_width)
+            draw_row_itog(ev.Graphics, current_coord, cell_width, row_height)
         Catch ex As Exception
 
         End Try
 
         ' Moves past the totals row and leaves one blank row before the summary.
-        current_coord = current_coord + New Point(0, column_width * 2)
+        current_coord = current_coord + New Point(0, row_height * 2)
 
-        ' The summary is printed only if column_width * 5 more fits above the margin. Otherwise
+        ' The summary is printed only if row_height * 5 more fits above the margin. Otherwise
         ' another page is asked for; there count_names already equals the row count, so no pupil
         ' rows are drawn.
-        If current_coord.Y + column_width * 5 > ev.PageSettings.Bounds.Height - 60 Then
+        If current_coord.Y + row_height * 5 > ev.PageSettings.Bounds.Height - left_margin Then
             ev.HasMorePages = True
             printForm.numberlist.Maximum += 1
         Else
@@ -336,7 +330,7 @@ Module printModule
 
             ev.Graphics.DrawString("Учеников, не проходивших проверку техники чтения: " & osut & " чел. из " & count_names & " чел.", printFont, Brushes.Black, current_coord)
 
-            current_coord = current_coord + New Point(0, column_width)
+            current_coord = current_coord + New Point(0, row_height)
 
             ' Divides by pupils who were tested. Integer "/" yields a Double, so zero tested
             ' pupils prints NaN or Infinity rather than throwing. Example: grade sum 72 over 20 −
@@ -345,7 +339,7 @@ Module printModule
             med_ocenka = Math.Round(med_ocenka, 2)
             ev.Graphics.DrawString("Средний балл: " & med_ocenka & ".", printFont, Brushes.Black, current_coord)
 
-            current_coord = current_coord + New Point(0, column_width)
+            current_coord = current_coord + New Point(0, row_height)
 
             ' Weights grades 5/4/3/2 as 100/64/36/16. Example: 10 fives, 6 fours and 2 threes over
             ' 18 pupils give (1000 + 384 + 72) / 18 = 80.9, printed as 81.
@@ -353,14 +347,14 @@ Module printModule
             stepen_obuchenosti = Math.Round(stepen_obuchenosti, 0)
             ev.Graphics.DrawString("Cтепень обученности класса (формула В.П.Симонова): " & stepen_obuchenosti & ".", printFont, Brushes.Black, current_coord)
 
-            current_coord = current_coord + New Point(0, column_width)
+            current_coord = current_coord + New Point(0, row_height)
 
             ' Math.Round defaults to banker's rounding, so 12.5 prints as 12.
             ev.Graphics.DrawString("Читают ниже нормы: " & nije_norm & " учеников, что составляет примерно " & Math.Round(nije_norm / (count_names - osut) * 100, 0) & " % от учеников, прошедших проверку.", printFont, Brushes.Black, current_coord)
-            current_coord = current_coord + New Point(0, column_width)
+            current_coord = current_coord + New Point(0, row_height)
 
             ev.Graphics.DrawString("Читают в пределах нормы: " & norm & " учеников, что составляет примерно " & Math.Round(norm / (count_names - osut) * 100, 0) & " % от учеников, прошедших проверку.", printFont, Brushes.Black, current_coord)
-            current_coord = current_coord + New Point(0, column_width)
+            current_coord = current_coord + New Point(0, row_height)
 
             ' "&" binds looser than "-", so the subtraction runs first. This share is 100 minus
             ' the two rounded shares above, not vishe_norm, so the three printed percentages add
@@ -371,22 +365,22 @@ Module printModule
 
 
 
-1:
+thick_frames:
         ' Height is the 7 header rows plus the rows counted on this page. Each frame's right edge
         ' falls on a group boundary at 1, 8, 13, 17, 25, 26 and 27 cells.
-        ev.Graphics.DrawRectangle(thin_pen, New Rectangle(New Point(left_margin, coord_y_first), New Size(row_height, (local_count_names + 7) * column_width)))
-        ev.Graphics.DrawRectangle(thin_pen, New Rectangle(New Point(left_margin, coord_y_first), New Size(8 * row_height, (local_count_names + 7) * column_width)))
-        ev.Graphics.DrawRectangle(thin_pen, New Rectangle(New Point(left_margin, coord_y_first), New Size(13 * row_height, (local_count_names + 7) * column_width)))
-        ev.Graphics.DrawRectangle(thin_pen, New Rectangle(New Point(left_margin, coord_y_first), New Size(17 * row_height, (local_count_names + 7) * column_width)))
+        ev.Graphics.DrawRectangle(thick_pen, New Rectangle(New Point(left_margin, coord_y_first), New Size(cell_width, (local_count_names + 7) * row_height)))
+        ev.Graphics.DrawRectangle(thick_pen, New Rectangle(New Point(left_margin, coord_y_first), New Size(8 * cell_width, (local_count_names + 7) * row_height)))
+        ev.Graphics.DrawRectangle(thick_pen, New Rectangle(New Point(left_margin, coord_y_first), New Size(13 * cell_width, (local_count_names + 7) * row_height)))
+        ev.Graphics.DrawRectangle(thick_pen, New Rectangle(New Point(left_margin, coord_y_first), New Size(17 * cell_width, (local_count_names + 7) * row_height)))
 
-        ev.Graphics.DrawRectangle(thin_pen, New Rectangle(New Point(left_margin, coord_y_first), New Size(25 * row_height, (local_count_names + 7) * column_width)))
-        ev.Graphics.DrawRectangle(thin_pen, New Rectangle(New Point(left_margin, coord_y_first), New Size(26 * row_height, (local_count_names + 7) * column_width)))
-        ev.Graphics.DrawRectangle(thin_pen, New Rectangle(New Point(left_margin, coord_y_first), New Size(27 * row_height, (local_count_names + 7) * column_width)))
+        ev.Graphics.DrawRectangle(thick_pen, New Rectangle(New Point(left_margin, coord_y_first), New Size(25 * cell_width, (local_count_names + 7) * row_height)))
+        ev.Graphics.DrawRectangle(thick_pen, New Rectangle(New Point(left_margin, coord_y_first), New Size(26 * cell_width, (local_count_names + 7) * row_height)))
+        ev.Graphics.DrawRectangle(thick_pen, New Rectangle(New Point(left_margin, coord_y_first), New Size(27 * cell_width, (local_count_names + 7) * row_height)))
 
         ' Frames the count group (cells 17–20) and the whole error group (cells 17–25), starting
         ' below the top tier.
-        ev.Graphics.DrawRectangle(thin_pen, New Rectangle(New Point(left_margin + 17 * row_height, coord_y_first + column_width), New Size(3 * row_height, (local_count_names + 6) * column_width)))
-        ev.Graphics.DrawRectangle(thin_pen, New Rectangle(New Point(left_margin + 17 * row_height, coord_y_first + column_width), New Size(8 * row_height, (local_count_names + 6) * column_width)))
+        ev.Graphics.DrawRectangle(thick_pen, New Rectangle(New Point(left_margin + 17 * cell_width, coord_y_first + row_height), New Size(3 * cell_width, (local_count_names + 6) * row_height)))
+        ev.Graphics.DrawRectangle(thick_pen, New Rectangle(New Point(left_margin + 17 * cell_width, coord_y_first + row_height), New Size(8 * cell_width, (local_count_names + 6) * row_height)))
     End Sub
 
     Private Sub load_data()
@@ -408,7 +402,7 @@ Module printModule
     End Sub
 
     ''' <summary>
-    ''' l_width receives row_height (39) and l_height receives column_width (18). The Double
+    ''' l_width receives cell_width (39) and l_height receives row_height (18). The Double
     ''' arguments are converted to Integer on the call.
     ''' </summary>
     Private Sub draw_row(ByVal gr As Graphics, ByVal p As Point, ByVal l_width As Integer, ByVal l_height As Integer, ByVal mas() As String)
@@ -439,8 +433,8 @@ Module printModule
         ' With fewer than three fields, indexing split_mas throws here, after the number and name
         ' boxes are outlined. The caller swallows the exception and the rest of the row is not
         ' drawn.
-        Dim teml_size As SizeF = gr.MeasureString(split_mas(0), printFont)
-        Dim temp_min_size As SizeF = gr.MeasureString(split_mas(1), printFont)
+        Dim skorost_size As SizeF = gr.MeasureString(split_mas(0), printFont)
+        Dim otveti_size As SizeF = gr.MeasureString(split_mas(1), printFont)
         Dim ocenka_size As SizeF = gr.MeasureString(split_mas(2), printFont)
         gr.DrawString(mas(0), printFont, Brushes.Black, p + New Point(l_width * 7 / 2 - size1.Width / 2, l_height / 2 - size1.Height / 2))
         Try
@@ -463,7 +457,7 @@ Module printModule
 
 
         gr.DrawRectangle(Pens.Black, New Rectangle(p, New Size(l_width * 2, l_height)))
-        gr.DrawString(split_mas(0), printFont, Brushes.Black, p + New Point(l_width - teml_size.Width / 2, l_height / 2 - teml_size.Height / 2))
+        gr.DrawString(split_mas(0), printFont, Brushes.Black, p + New Point(l_width - skorost_size.Width / 2, l_height / 2 - skorost_size.Height / 2))
 
         p = p + New Point(l_width * 2, 0)
 
@@ -593,7 +587,7 @@ Module printModule
         p = p + New Point(l_width, 0)
 
 
-        gr.DrawString(split_mas(1), printFont, Brushes.Black, p + New Point(l_width / 2 - temp_min_size.Width / 2, l_height / 2 - temp_min_size.Height / 2))
+        gr.DrawString(split_mas(1), printFont, Brushes.Black, p + New Point(l_width / 2 - otveti_size.Width / 2, l_height / 2 - otveti_size.Height / 2))
 
         p = p + New Point(l_width, 0)
 
@@ -639,129 +633,129 @@ Module printModule
         Dim size_res As SizeF = gr.MeasureString(res.ToString, printFont)
 
         ' "Итого:" spans the number and name cells (8 × 39).
-        gr.DrawRectangle(thin_pen, New Rectangle(p, New Size(l_width * 8, l_height)))
+        gr.DrawRectangle(thick_pen, New Rectangle(p, New Size(l_width * 8, l_height)))
         gr.DrawString("Итого:", printFont, Brushes.Black, p + New Point(l_width * 8 / 2 - size1.Width / 2, l_height / 2 - size1.Height / 2))
 
         p = p + New Point(l_width * 8, 0)
 
-        gr.DrawRectangle(thin_pen, New Rectangle(p, New Size(l_width * 2, l_height)))
+        gr.DrawRectangle(thick_pen, New Rectangle(p, New Size(l_width * 2, l_height)))
         gr.DrawString(res.ToString, printFont, Brushes.Black, p + New Point(l_width * 2 / 2 - size_res.Width / 2, l_height / 2 - size_res.Height / 2))
 
         p = p + New Point(l_width * 2, 0)
 
         Dim slova_nije_norma As SizeF = gr.MeasureString(nije_norm.ToString, printFont)
 
-        gr.DrawRectangle(thin_pen, New Rectangle(p, New Size(l_width, l_height)))
+        gr.DrawRectangle(thick_pen, New Rectangle(p, New Size(l_width, l_height)))
         gr.DrawString(nije_norm.ToString, printFont, Brushes.Black, p + New Point(l_width / 2 - slova_nije_norma.Width / 2, l_height / 2 - slova_nije_norma.Height / 2))
 
         p = p + New Point(l_width, 0)
 
         Dim slova_norma As SizeF = gr.MeasureString(norm.ToString, printFont)
 
-        gr.DrawRectangle(thin_pen, New Rectangle(p, New Size(l_width, l_height)))
+        gr.DrawRectangle(thick_pen, New Rectangle(p, New Size(l_width, l_height)))
         gr.DrawString(norm.ToString, printFont, Brushes.Black, p + New Point(l_width / 2 - slova_norma.Width / 2, l_height / 2 - slova_norma.Height / 2))
 
         p = p + New Point(l_width, 0)
 
         Dim slova_vishe_norme As SizeF = gr.MeasureString(vishe_norm.ToString, printFont)
 
-        gr.DrawRectangle(thin_pen, New Rectangle(p, New Size(l_width, l_height)))
+        gr.DrawRectangle(thick_pen, New Rectangle(p, New Size(l_width, l_height)))
         gr.DrawString(vishe_norm.ToString, printFont, Brushes.Black, p + New Point(l_width / 2 - slova_vishe_norme.Width / 2, l_height / 2 - slova_vishe_norme.Height / 2))
 
         p = p + New Point(l_width, 0)
 
         Dim slova_bykvi As SizeF = gr.MeasureString(bykvi.ToString, printFont)
 
-        gr.DrawRectangle(thin_pen, New Rectangle(p, New Size(l_width, l_height)))
+        gr.DrawRectangle(thick_pen, New Rectangle(p, New Size(l_width, l_height)))
         gr.DrawString(bykvi.ToString, printFont, Brushes.Black, p + New Point(l_width / 2 - slova_bykvi.Width / 2, l_height / 2 - slova_bykvi.Height / 2))
 
         p = p + New Point(l_width, 0)
 
         Dim slova_slogi As SizeF = gr.MeasureString(slogi.ToString, printFont)
 
-        gr.DrawRectangle(thin_pen, New Rectangle(p, New Size(l_width, l_height)))
+        gr.DrawRectangle(thick_pen, New Rectangle(p, New Size(l_width, l_height)))
         gr.DrawString(slogi.ToString, printFont, Brushes.Black, p + New Point(l_width / 2 - slova_slogi.Width / 2, l_height / 2 - slova_slogi.Height / 2))
 
         p = p + New Point(l_width, 0)
 
         Dim slova_slogiislova As SizeF = gr.MeasureString(slovaislogi.ToString, printFont)
 
-        gr.DrawRectangle(thin_pen, New Rectangle(p, New Size(l_width, l_height)))
+        gr.DrawRectangle(thick_pen, New Rectangle(p, New Size(l_width, l_height)))
         gr.DrawString(slovaislogi.ToString, printFont, Brushes.Black, p + New Point(l_width / 2 - slova_slogiislova.Width / 2, l_height / 2 - slova_slogiislova.Height / 2))
 
         p = p + New Point(l_width, 0)
 
         Dim slova_slova As SizeF = gr.MeasureString(slova.ToString, printFont)
 
-        gr.DrawRectangle(thin_pen, New Rectangle(p, New Size(l_width, l_height)))
+        gr.DrawRectangle(thick_pen, New Rectangle(p, New Size(l_width, l_height)))
         gr.DrawString(slova.ToString, printFont, Brushes.Black, p + New Point(l_width / 2 - slova_slova.Width / 2, l_height / 2 - slova_slova.Height / 2))
 
         p = p + New Point(l_width, 0)
 
         Dim slova_bezosh As SizeF = gr.MeasureString(bezosh.ToString, printFont)
 
-        gr.DrawRectangle(thin_pen, New Rectangle(p, New Size(l_width, l_height)))
+        gr.DrawRectangle(thick_pen, New Rectangle(p, New Size(l_width, l_height)))
         gr.DrawString(bezosh.ToString, printFont, Brushes.Black, p + New Point(l_width / 2 - slova_bezosh.Width / 2, l_height / 2 - slova_bezosh.Height / 2))
 
         p = p + New Point(l_width, 0)
 
         Dim slova_odinosh As SizeF = gr.MeasureString(odinosh.ToString, printFont)
 
-        gr.DrawRectangle(thin_pen, New Rectangle(p, New Size(l_width, l_height)))
+        gr.DrawRectangle(thick_pen, New Rectangle(p, New Size(l_width, l_height)))
         gr.DrawString(odinosh.ToString, printFont, Brushes.Black, p + New Point(l_width / 2 - slova_odinosh.Width / 2, l_height / 2 - slova_odinosh.Height / 2))
 
         p = p + New Point(l_width, 0)
 
         Dim slova_triosh As SizeF = gr.MeasureString(triosh.ToString, printFont)
 
-        gr.DrawRectangle(thin_pen, New Rectangle(p, New Size(l_width, l_height)))
+        gr.DrawRectangle(thick_pen, New Rectangle(p, New Size(l_width, l_height)))
         gr.DrawString(triosh.ToString, printFont, Brushes.Black, p + New Point(l_width / 2 - slova_triosh.Width / 2, l_height / 2 - slova_triosh.Height / 2))
 
         p = p + New Point(l_width, 0)
 
         Dim slova_zamena As SizeF = gr.MeasureString(zamena.ToString, printFont)
 
-        gr.DrawRectangle(thin_pen, New Rectangle(p, New Size(l_width, l_height)))
+        gr.DrawRectangle(thick_pen, New Rectangle(p, New Size(l_width, l_height)))
         gr.DrawString(zamena.ToString, printFont, Brushes.Black, p + New Point(l_width / 2 - slova_zamena.Width / 2, l_height / 2 - slova_zamena.Height / 2))
 
         p = p + New Point(l_width, 0)
 
         Dim slova_propysk As SizeF = gr.MeasureString(propusk.ToString, printFont)
 
-        gr.DrawRectangle(thin_pen, New Rectangle(p, New Size(l_width, l_height)))
+        gr.DrawRectangle(thick_pen, New Rectangle(p, New Size(l_width, l_height)))
         gr.DrawString(propusk.ToString, printFont, Brushes.Black, p + New Point(l_width / 2 - slova_propysk.Width / 2, l_height / 2 - slova_propysk.Height / 2))
 
         p = p + New Point(l_width, 0)
 
         Dim slova_ydarenie As SizeF = gr.MeasureString(ydarenie.ToString, printFont)
 
-        gr.DrawRectangle(thin_pen, New Rectangle(p, New Size(l_width, l_height)))
+        gr.DrawRectangle(thick_pen, New Rectangle(p, New Size(l_width, l_height)))
         gr.DrawString(ydarenie.ToString, printFont, Brushes.Black, p + New Point(l_width / 2 - slova_ydarenie.Width / 2, l_height / 2 - slova_ydarenie.Height / 2))
 
         p = p + New Point(l_width, 0)
 
         Dim slova_okonchanie As SizeF = gr.MeasureString(okonchanie.ToString, printFont)
 
-        gr.DrawRectangle(thin_pen, New Rectangle(p, New Size(l_width, l_height)))
+        gr.DrawRectangle(thick_pen, New Rectangle(p, New Size(l_width, l_height)))
         gr.DrawString(okonchanie.ToString, printFont, Brushes.Black, p + New Point(l_width / 2 - slova_okonchanie.Width / 2, l_height / 2 - slova_okonchanie.Height / 2))
 
         p = p + New Point(l_width, 0)
 
         Dim slova_poterya As SizeF = gr.MeasureString(poterya.ToString, printFont)
 
-        gr.DrawRectangle(thin_pen, New Rectangle(p, New Size(l_width, l_height)))
+        gr.DrawRectangle(thick_pen, New Rectangle(p, New Size(l_width, l_height)))
         gr.DrawString(poterya.ToString, printFont, Brushes.Black, p + New Point(l_width / 2 - slova_poterya.Width / 2, l_height / 2 - slova_poterya.Height / 2))
 
         p = p + New Point(l_width, 0)
 
         ' The correct-answers column has no total; its cell stays empty.
-        gr.DrawRectangle(thin_pen, New Rectangle(p, New Size(l_width, l_height)))
+        gr.DrawRectangle(thick_pen, New Rectangle(p, New Size(l_width, l_height)))
 
         p = p + New Point(l_width, 0)
 
         Dim res_ozenok_size As SizeF = gr.MeasureString(res_ozenok.ToString, printFont)
 
-        gr.DrawRectangle(thin_pen, New Rectangle(p, New Size(l_width, l_height)))
+        gr.DrawRectangle(thick_pen, New Rectangle(p, New Size(l_width, l_height)))
         gr.DrawString(res_ozenok.ToString, printFont, Brushes.Black, p + New Point(l_width / 2 - res_ozenok_size.Width / 2, l_height / 2 - res_ozenok_size.Height / 2))
 
     End Sub
