@@ -252,7 +252,7 @@ Public Class main
         Next
     End Sub
 
-    Private Sub PictureBox6_Click(sender As System.Object, e As System.EventArgs) Handles start_test.Click
+    Private Sub start_test_Click(sender As System.Object, e As System.EventArgs) Handles start_test.Click
         If ycheniki.Text = Nothing Then
             MsgBox("Нужно выбрать ученика", Title:="Ошибка") : Exit Sub
         End If
@@ -452,7 +452,7 @@ Public Class main
         text_field.BringToFront()
     End Sub
 
-    Private Sub PictureBox6_Click_1(sender As System.Object, e As System.EventArgs) Handles PictureBox6.Click
+    Private Sub PictureBox6_Click(sender As System.Object, e As System.EventArgs) Handles PictureBox6.Click
         Dim result As MsgBoxResult = MsgBox("Удалить столбец из базы даных?", MsgBoxStyle.YesNo, "Удаление")
         If result = MsgBoxResult.No Then
             Exit Sub
@@ -536,18 +536,18 @@ Public Class main
             End If
         End If
     End Sub
-    Private Sub PictureBox3_MouseEnter_1(sender As Object, e As System.EventArgs) Handles PictureBox11.MouseEnter
+    Private Sub PictureBox11_MouseEnter(sender As Object, e As System.EventArgs) Handles PictureBox11.MouseEnter
         sender.Image = My.Resources.window_close3
     End Sub
-    Private Sub PictureBox3_MouseLeave_1(sender As Object, e As System.EventArgs) Handles PictureBox11.MouseLeave
+    Private Sub PictureBox11_MouseLeave(sender As Object, e As System.EventArgs) Handles PictureBox11.MouseLeave
         sender.Image = My.Resources.window_close
     End Sub
-    Private Sub PictureBox3_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles PictureBox11.MouseDown
+    Private Sub PictureBox11_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles PictureBox11.MouseDown
 
         sender.BackgroundImage = My.Resources.window_close4
     End Sub
 
-    Private Sub PictureBox3_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles PictureBox11.MouseUp
+    Private Sub PictureBox11_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles PictureBox11.MouseUp
         sender.BackgroundImage = My.Resources.window_close
     End Sub
     Private Sub Pb_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles PictureBox5.MouseDown, PictureBox4.MouseDown, PictureBox3.MouseDown, PictureBox2.MouseDown

@@ -363,19 +363,19 @@ Public Class bases_of_data
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub PictureBox3_MouseEnter_1(sender As Object, e As EventArgs) Handles PictureBox7.MouseEnter
+    Private Sub PictureBox7_MouseEnter(sender As Object, e As EventArgs) Handles PictureBox7.MouseEnter
         sender.Image = My.Resources.window_close3
     End Sub
-    Private Sub PictureBox3_MouseLeave_1(sender As Object, e As EventArgs) Handles PictureBox7.MouseLeave
+    Private Sub PictureBox7_MouseLeave(sender As Object, e As EventArgs) Handles PictureBox7.MouseLeave
         sender.Image = My.Resources.window_close
     End Sub
 
-    Private Sub PictureBox3_MouseDown(sender As Object, e As MouseEventArgs) Handles PictureBox7.MouseDown
+    Private Sub PictureBox7_MouseDown(sender As Object, e As MouseEventArgs) Handles PictureBox7.MouseDown
         sender.BackgroundImage = My.Resources.window_close4
     End Sub
 
 
-    Private Sub PictureBox3_MouseUp(sender As Object, e As MouseEventArgs) Handles PictureBox7.MouseUp
+    Private Sub PictureBox7_MouseUp(sender As Object, e As MouseEventArgs) Handles PictureBox7.MouseUp
         sender.BackgroundImage = My.Resources.window_close
     End Sub
 

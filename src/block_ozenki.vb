@@ -303,18 +303,18 @@ Public Class block_ozenki
 
 
     End Sub
-    Private Sub PictureBox3_MouseEnter_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox11.MouseEnter
+    Private Sub PictureBox11_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox11.MouseEnter
         sender.Image = My.Resources.window_close3
     End Sub
-    Private Sub PictureBox3_MouseLeave_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox11.MouseLeave
+    Private Sub PictureBox11_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox11.MouseLeave
         sender.Image = My.Resources.window_close
     End Sub
 
-    Private Sub PictureBox3_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox11.MouseDown
+    Private Sub PictureBox11_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox11.MouseDown
         sender.BackgroundImage = My.Resources.window_close4
     End Sub
 
-    Private Sub PictureBox3_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox11.MouseUp
+    Private Sub PictureBox11_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox11.MouseUp
         sender.BackgroundImage = My.Resources.window_close
     End Sub
 

@@ -134,20 +134,20 @@ Public Class quest_to_text
 
     End Sub
 
-    Private Sub PictureBox3_MouseEnter_1(sender As Object, e As EventArgs) Handles PictureBox8.MouseEnter
+    Private Sub PictureBox8_MouseEnter(sender As Object, e As EventArgs) Handles PictureBox8.MouseEnter
         PictureBox8.Image = My.Resources.window_close3
 
     End Sub
 
-    Private Sub PictureBox3_MouseLeave_1(sender As Object, e As EventArgs) Handles PictureBox8.MouseLeave
+    Private Sub PictureBox8_MouseLeave(sender As Object, e As EventArgs) Handles PictureBox8.MouseLeave
         PictureBox8.Image = My.Resources.window_close
     End Sub
 
-    Private Sub PictureBox3_MouseDown(sender As Object, e As MouseEventArgs) Handles PictureBox8.MouseDown
+    Private Sub PictureBox8_MouseDown(sender As Object, e As MouseEventArgs) Handles PictureBox8.MouseDown
         PictureBox8.BackgroundImage = My.Resources.window_close4
     End Sub
 
-    Private Sub PictureBox3_MouseUp(sender As Object, e As MouseEventArgs) Handles PictureBox8.MouseUp
+    Private Sub PictureBox8_MouseUp(sender As Object, e As MouseEventArgs) Handles PictureBox8.MouseUp
         PictureBox8.BackgroundImage = My.Resources.window_close
     End Sub
 
