@@ -150,32 +150,32 @@ Public Class bases_of_data
         DataGrid_names.Columns(0).Width = 180 ''''задание ширины столбика
         main.ycheniki.DataSource = DT ''''в комбобокс записываем данные с DT
         main.ycheniki.DisplayMember = "Spisok" '''задаём имя столбца из которого формировались данные для btn или ComBo
-        Dim mycon As New OleDb.OleDbDataAdapter ''''обьявляем базу данных
+        Dim adapter2 As OleDbDataAdapter ''''обьявляем базу данных
         Dim dt2 As DataTable
         Dim command2 As OleDbCommand
-        Dim line As Integer
+        Dim columns_count As Integer
         ''Формирование темы'''''''
         command2 = New OleDbCommand("SELECT * FROM [Ученики]", connection_to_bd) '''создание переменой в диапазоне всей таблици
         dt2 = New DataTable ' таблица , содержашая столбики
-        mycon = New OleDbDataAdapter(command2) ''задание таблицы по таблице данных
-        mycon.Fill(dt2)   '''подключения таблицы
-        line = dt2.Columns.Count   '''задаём количество столбиков в таблице
+        adapter2 = New OleDbDataAdapter(command2) ''задание таблицы по таблице данных
+        adapter2.Fill(dt2)   '''подключения таблицы
+        columns_count = dt2.Columns.Count   '''задаём количество столбиков в таблице
         main.thema.Items.Clear() '''очищаем элемент от строк
         main.thema.Text = Nothing    '''мотирование названия столбика
         ' Columns 0 and 1 are Код and Spisok; every column from index 2 on is a reading topic
         ' named by its header. The table must keep those two columns first, or they would be
         ' listed as topics.
-        If line > 2 Then '''так как 1 и 2 стобики ни чего не связанного с остальными то: если столбики свыше 3-х то:
-            For e = 2 To line - 1 Step 1 '''для столбиков с 3по последний
-                main.thema.Items.Add(dt2.Columns.Item(e).ColumnName) '''при каждом новом добавлении под-заголовков в comboBoxe  название компонент столбика (новая тема)
-            Next e
+        If columns_count > 2 Then '''так как 1 и 2 стобики ни чего не связанного с остальными то: если столбики свыше 3-х то:
+            For col = 2 To columns_count - 1 Step 1 '''для столбиков с 3по последний
+                main.thema.Items.Add(dt2.Columns.Item(col).ColumnName) '''при каждом новом добавлении под-заголовков в comboBoxe  название компонент столбика (новая тема)
+            Next col
         End If
         Try
             ' Selects the last topic. With 5 columns the topics are columns 2 to 4, giving 3
             ' items, and the index is 5 - 3 = 2. With only the 2 base columns the index is -1,
             ' which clears the selection. The Try absorbs the out-of-range case when there are
             ' fewer than 2 columns.
-            main.thema.SelectedIndex = line - 3 ''''задаём номер выделения для последнего добавленого элемента (пред. цикла ,заголовков)
+            main.thema.SelectedIndex = columns_count - 3 ''''задаём номер выделения для последнего добавленого элемента (пред. цикла ,заголовков)
         Catch ex As Exception
         End Try
     End Sub
@@ -247,7 +247,7 @@ Public Class bases_of_data
         Dim adress_for_delete As String ''переменная для хранения адресса удаляемых элементов
         Dim MSG_for_delete As MsgBoxResult ''переменная для определения необходимости удалить базу
         Try
-            adress_for_delete = start_path & "\" & ListView1.SelectedItems(0).Text.ToString & ".mdb"  ''задание адресса удаляемого элемента 
+            adress_for_delete = start_path & "\" & ListView1.SelectedItems(0).Text & ".mdb"  ''задание адресса удаляемого элемента 
         Catch ex As Exception
             Exit Sub
         End Try
@@ -255,11 +255,10 @@ Public Class bases_of_data
         If MSG_for_delete = MsgBoxResult.No Then Exit Sub '''''если не удаляем пропускаем процедуру
         Select Case MSG_for_delete ''''определение ответа ДА НЕТ  сравнивая с внутри содержащимся
             Case MsgBoxResult.Yes '''если ответ Да то удаление базы 
-                Dim query_select As String = start_path & "\" & ListView1.SelectedItems(0).Text.ToString & ".mdb"
                 ' Jet keeps the .mdb file open while connected, so the connection is closed before
                 ' the delete when the list being deleted is the open one.
-                If connection_to_bd.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & query_select Then connection_to_bd.Close() ''закрываем подключение к базе данных
-                System.IO.File.Delete(query_select) ''удаляем базу данных
+                If connection_to_bd.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & adress_for_delete Then connection_to_bd.Close() ''закрываем подключение к базе данных
+                System.IO.File.Delete(adress_for_delete) ''удаляем базу данных
                 refresh_base() ''' обновляеи листView
             Case MsgBoxResult.No  ''' выход из меню запроса
         End Select
@@ -285,10 +284,8 @@ Public Class bases_of_data
         text_field.BringToFront()
     End Sub
     Private Sub ПереименоватьToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ПереименоватьToolStripMenuItem.Click '''переименование имени файла 
-        Dim old_name As String '''переменная для хранения пути изменяемой базы данных
         Try
-            old_name = start_path & "\" & ListView1.SelectedItems(0).Text.ToString & ".mdb" ''путь к изменяемому объекту
-            string_rename = start_path & "\" & ListView1.SelectedItems(0).Text.ToString & ".mdb" ''путь к изменяемому объекту (вспомогательный при подтверждения переименования
+            string_rename = start_path & "\" & ListView1.SelectedItems(0).Text & ".mdb" ''путь к изменяемому объекту (вспомогательный при подтверждения переименования
         Catch ex As Exception
             Exit Sub
         End Try
@@ -304,7 +301,7 @@ Public Class bases_of_data
         pb_cancel_rename.Location = pb_ok_rename.Location + New Point(15, 0) ''задаём расположение элемента
         text_field_rename.Location = New Point(10, 10) ''задаём расположение элемента
         ' The box starts with the name without its extension; ".mdb" is added back on confirm.
-        text_field_rename.Text = ListView1.SelectedItems(0).Text.ToString
+        text_field_rename.Text = ListView1.SelectedItems(0).Text
         pb_back_rename.BringToFront()
         pb_ok_rename.BringToFront()
         pb_cancel_rename.BringToFront()
@@ -318,7 +315,7 @@ Public Class bases_of_data
         If connection_to_bd.State = ConnectionState.Open AndAlso connection_to_bd.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & old_path Then ''''есть ли подключение к базе
             connection_to_bd.Close() ''''закрытое подключение
             Try
-                new_path = text_field_rename.Text.ToString & ".mdb" ''задание переименованного пути
+                new_path = text_field_rename.Text & ".mdb" ''задание переименованного пути
                 ' RenameFile takes a bare file name as the new name, not a full path. It throws if
                 ' the name has path characters or the target already exists, and the catch then
                 ' reopens the list and closes the overlay.
@@ -337,7 +334,7 @@ Public Class bases_of_data
             End Try
         Else
             Try
-                new_path = text_field_rename.Text.ToString & ".mdb" ''''при не "подключённой" базе
+                new_path = text_field_rename.Text & ".mdb" ''''при не "подключённой" базе
                 My.Computer.FileSystem.RenameFile(old_path, new_path)
                 refresh_base()
             Catch ex As Exception
@@ -385,11 +382,11 @@ Public Class bases_of_data
         Me.Hide()
     End Sub
     Private Sub ListView1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListView1.SelectedIndexChanged '' на событие выбора элемента их базой
-        Dim query_select As String '''пусть к базе данных
+        Dim base_path As String '''пусть к базе данных
         ' SelectedIndexChanged also fires when the selection is cleared. SelectedItems(0) then
         ' throws and the handler exits.
         Try
-            query_select = start_path & "\" & ListView1.SelectedItems(0).Text.ToString & ".mdb"  '''добовление пути
+            base_path = start_path & "\" & ListView1.SelectedItems(0).Text & ".mdb"  '''добовление пути
         Catch ex As Exception '''при выходе заголовка
             Exit Sub  '''выход из функции
         End Try
@@ -400,7 +397,7 @@ Public Class bases_of_data
         ListView1.SelectedItems(0).ImageIndex = 1
         ''' подключения новой базы
         connection_to_bd.Close() ''' the list opened before is closed, or its file stays held open
-        connection_to_bd = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & query_select)
+        connection_to_bd = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & base_path)
         connection_to_bd.Open()
         load_data() ''основная функция 
     End Sub
