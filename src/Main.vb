@@ -77,13 +77,12 @@ Public Class main
                 ' not 3. Label2 uses the same rule, so the two counts agree.
                 vremaenii_str = Replace(vremaenii_str, " - ", " ")
                 Dim vremaenii_massiv As String() = vremaenii_str.Split(" "c)
-                Dim str_massiv As String() = vremaenii_str.Split(ControlChars.CrLf)
                 Try
                     ' The speed is the number of words before the caret, times 60, divided by the
                     ' elapsed seconds. For example, 45 words at 00:30 gives 45*60/30 = 90
                     ' words/min, and at 01:00 it equals the word count. With no elapsed time the
                     ' division gives infinity, CInt throws, and the Catch below runs.
-                    result_skorost = CInt((vremaenii_str.Split(" "c).Length * 60) / (cur_time.Minute * 60 + cur_time.Second))
+                    result_skorost = CInt((vremaenii_massiv.Length * 60) / (cur_time.Minute * 60 + cur_time.Second))
                     Timer1.Stop()
                     sp.Stop()
                     quest_to_text.ShowDialog()
@@ -110,8 +109,8 @@ Public Class main
         time_box.Text = "00:00"
         TextBox1.Select(0, 0)
         Timer1.Interval = 1000
-        If Not Directory.Exists(My.Computer.FileSystem.CurrentDirectory.ToString & "\Texts") Then Directory.CreateDirectory(My.Computer.FileSystem.CurrentDirectory.ToString & "\Texts")
-        path_to_reading = My.Computer.FileSystem.CurrentDirectory.ToString & "\Texts"
+        If Not Directory.Exists(My.Computer.FileSystem.CurrentDirectory & "\Texts") Then Directory.CreateDirectory(My.Computer.FileSystem.CurrentDirectory & "\Texts")
+        path_to_reading = My.Computer.FileSystem.CurrentDirectory & "\Texts"
         Dim all_folders As String() = Directory.GetDirectories(path_to_reading)
         For Each folder In all_folders
             collection.Nodes.Add(IO.Path.GetFileName(folder))
@@ -136,9 +135,9 @@ Public Class main
         ' A two-digit second (10 to 59) needs no padding; 7 becomes "00:07". The minute is only
         ' ever 0 or 1 here, so one leading "0" is enough.
         If cur_time.Second.ToString.Length = 2 Then
-            uhodyashee = CStr(0) & cur_time.Minute & ":" & cur_time.Second
+            uhodyashee = "0" & cur_time.Minute & ":" & cur_time.Second
         Else
-            uhodyashee = CStr(0) & cur_time.Minute & ":" & CStr(0) & cur_time.Second
+            uhodyashee = "0" & cur_time.Minute & ":0" & cur_time.Second
         End If
         time_box.Text = uhodyashee
         ' After 60 ticks of 1000 ms the minute is over. The box then reads exactly "01:00", the
@@ -281,7 +280,7 @@ Public Class main
         Try
             Dim str_command As String = ("SELECT * FROM Ученики WHERE Spisok=?")
             Dim new_pr As New OleDb.OleDbCommand(str_command, connection_to_bd)
-            new_pr.Parameters.AddWithValue("@Spisok", ycheniki.Text.ToString())
+            new_pr.Parameters.AddWithValue("@Spisok", ycheniki.Text)
             new_pr.ExecuteNonQuery()
 
             Dim adapt As New OleDb.OleDbDataAdapter(new_pr)
@@ -309,7 +308,7 @@ Public Class main
                     End Try
                 End If
             Next
-            Label1.Text() = expert_result
+            Label1.Text = expert_result
         Catch ex As Exception
         End Try
     End Sub
@@ -338,7 +337,7 @@ Public Class main
             Try
                 Dim str_command As String = ("SELECT * FROM Ученики WHERE Spisok=?")
                 Dim new_pr As New OleDb.OleDbCommand(str_command, connection_to_bd)
-                new_pr.Parameters.AddWithValue("@Spisok", ycheniki.Text.ToString())
+                new_pr.Parameters.AddWithValue("@Spisok", ycheniki.Text)
                 new_pr.ExecuteNonQuery()
 
                 Dim adapt As New OleDb.OleDbDataAdapter(new_pr)
@@ -368,58 +367,57 @@ Public Class main
     ''' </summary>
     Private Function find_statictic(ByVal str As String()) As String
         Dim all_result As String
-        Dim rabota_s_failami As New List(Of String)
-        rabota_s_failami = str.ToList
+        Dim result_tags As List(Of String) = str.ToList
 
         all_result = Nothing
 
         all_result &= "Скорость чтения: " & str(0) & " слов/мин.;" & ControlChars.CrLf
-        If rabota_s_failami.Contains("temp/nije") Then
+        If result_tags.Contains("temp/nije") Then
             all_result &= "Темп чтения: ниже нормы;" & ControlChars.CrLf
         End If
-        If rabota_s_failami.Contains("temp/norma") Then
+        If result_tags.Contains("temp/norma") Then
             all_result &= "Темп чтения: норма;" & ControlChars.CrLf
         End If
-        If rabota_s_failami.Contains("temp/vishe") Then
+        If result_tags.Contains("temp/vishe") Then
             all_result &= "Темп чтения: выше нормы;" & ControlChars.CrLf
         End If
 
-        If rabota_s_failami.Contains("sposob/bukvi") Then
+        If result_tags.Contains("sposob/bukvi") Then
             all_result &= "Способ чтения: по буквам;" & ControlChars.CrLf
         End If
-        If rabota_s_failami.Contains("sposob/slogi") Then
+        If result_tags.Contains("sposob/slogi") Then
             all_result &= "Способ чтения: по слогам;" & ControlChars.CrLf
         End If
-        If rabota_s_failami.Contains("sposob/slogiislova") Then
+        If result_tags.Contains("sposob/slogiislova") Then
             all_result &= "Способ чтения: по слогам и словам;" & ControlChars.CrLf
         End If
-        If rabota_s_failami.Contains("sposob/slova") Then
+        If result_tags.Contains("sposob/slova") Then
             all_result &= "Способ чтения: целые слова;" & ControlChars.CrLf
         End If
 
-        If rabota_s_failami.Contains("oshib/bez") Then
+        If result_tags.Contains("oshib/bez") Then
             all_result &= "Ошибки: без ошибок;" & ControlChars.CrLf
         End If
-        If rabota_s_failami.Contains("oshib/odin") Then
+        If result_tags.Contains("oshib/odin") Then
             all_result &= "Ошибки: допущено 1-2 ошибки " & ControlChars.CrLf & "следующего характера:" & ControlChars.CrLf
         End If
-        If rabota_s_failami.Contains("oshib/bolee") Then
+        If result_tags.Contains("oshib/bolee") Then
             all_result &= "Ошибки: допущено более 3 ошибок" & ControlChars.CrLf & "следующего характера:" & ControlChars.CrLf
         End If
         ' The error kinds follow the count line, which ends with "следующего характера:".
-        If rabota_s_failami.Contains("vid/zamenabykv") Then
+        If result_tags.Contains("vid/zamenabykv") Then
             all_result &= "      замена букв;" & ControlChars.CrLf
         End If
-        If rabota_s_failami.Contains("vid/propysk") Then
+        If result_tags.Contains("vid/propysk") Then
             all_result &= "      пропуск букв, слов;" & ControlChars.CrLf
         End If
-        If rabota_s_failami.Contains("vid/ydarenie") Then
+        If result_tags.Contains("vid/ydarenie") Then
             all_result &= "      в ударениях;" & ControlChars.CrLf
         End If
-        If rabota_s_failami.Contains("vid/okonchan") Then
+        If result_tags.Contains("vid/okonchan") Then
             all_result &= "      в окончаниях;" & ControlChars.CrLf
         End If
-        If rabota_s_failami.Contains("vid/poterya") Then
+        If result_tags.Contains("vid/poterya") Then
             all_result &= "      потеря строки;" & ControlChars.CrLf
         End If
         all_result &= "Верно отвечено на вопросы: " & str(1) & ";" & ControlChars.CrLf
@@ -511,11 +509,9 @@ Public Class main
     End Sub
 
     Private Sub name_pb_Click(sender As System.Object, e As System.EventArgs) Handles name_pb.Click
-        Dim uri As System.Uri
-        uri = New System.Uri("http://reading-program.example/")
         ' The address goes to the desktop's opener: Mono's shell-execute of a URL fails even where
         ' xdg-open is installed.
-        System.Diagnostics.Process.Start("xdg-open", uri.ToString())
+        System.Diagnostics.Process.Start("xdg-open", "http://reading-program.example/")
     End Sub
     Dim prim As New System.Media.SoundPlayer With {.Stream = My.Resources.receive}
     Private Sub name_pb_MouseEnter(sender As Object, e As System.EventArgs) Handles name_pb.MouseEnter
@@ -585,8 +581,8 @@ Public Class main
 
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
 
-        If Not Directory.Exists(My.Computer.FileSystem.CurrentDirectory.ToString & "\Texts") Then Directory.CreateDirectory(My.Computer.FileSystem.CurrentDirectory.ToString & "\Texts")
-        path_to_reading = My.Computer.FileSystem.CurrentDirectory.ToString & "\Texts"
+        If Not Directory.Exists(My.Computer.FileSystem.CurrentDirectory & "\Texts") Then Directory.CreateDirectory(My.Computer.FileSystem.CurrentDirectory & "\Texts")
+        path_to_reading = My.Computer.FileSystem.CurrentDirectory & "\Texts"
         ' This is the same listing as main_Load, but the tree is cleared first, so reloading does
         ' not duplicate nodes.
         collection.Nodes.Clear()
