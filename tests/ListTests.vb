@@ -1,6 +1,5 @@
 ''' <summary>
-''' Jobs 3, 4, 11, 12 and 13: pupil lists, pupils and tests, through the forms' own handlers over
-''' the Jet stand-in.
+''' Pupil lists, pupils and tests, through the forms' own handlers over the Jet stand-in.
 ''' </summary>
 Public Class ListTests
     Implements IDisposable

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Job 10: the main window's font, About window, window buttons and closing.
+''' The main window's font, About window, window buttons and closing.
 ''' </summary>
 Public Class MainWindowTests
 

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Job 9: the class report, previewed page by page and printed.
+''' The class report, previewed page by page and printed.
 ''' </summary>
 Public Class PrintTests
     Implements IDisposable

@@ -1,6 +1,6 @@
 ''' <summary>
-''' Jobs 1 (with texts), 2, 5, 6, 7 and 8: the texts, the timed reading, the questions, the
-''' grading and the pupil's report, through the forms' own handlers.
+''' The texts, the timed reading, the questions, the grading and the pupil's report, through the
+''' forms' own handlers.
 ''' </summary>
 Public Class ReadingTests
     Implements IDisposable
